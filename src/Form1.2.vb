@@ -51,6 +51,13 @@ Partial Public Class Form1
         End If
 
     End Sub
+    ''' <summary>
+    ''' Writes the compile line as comprci.bat in the source folder, replacing the last one; this is
+    ''' the batch file run_compiler runs.
+    ''' </summary>
+    Private Sub comp_batchfile(ByVal compline As String)
+        System.IO.File.WriteAllText(My.Settings.sourcedir + "\" + "comprci.bat", compline)
+    End Sub
     Private Sub save_code()
         Dim str As String
         ' An empty code box also matches Nothing here.

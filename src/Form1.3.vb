@@ -510,6 +510,38 @@ Partial Public Class Form1
         run_emulator()
 
     End Sub
+    ''' <summary>
+    ''' Starts the checked target's emulator, without waiting, on the file the compile line wrote;
+    ''' the Apple's emulator gets the disk image that the CiderPress step filled.
+    ''' </summary>
+    Private Sub run_emulator()
+        Dim emulator, prefix, program, machine As String
+        program = My.Settings.sourcedir + "\" + Project_Name + "."
+        If c64ts_RadioButton.Checked = True Then
+            machine = "C64" : emulator = c64_emulator : prefix = My.Settings.c64prefix
+            program = program + My.Settings.c64ext + My.Settings.c64postfix
+        ElseIf c128ts_RadioButton.Checked = True Then
+            machine = "C128" : emulator = c128_emulator : prefix = My.Settings.c128prefix
+            program = program + My.Settings.c128ext + My.Settings.c128postfix
+        ElseIf plus4ts_RadioButton.Checked = True Then
+            machine = "Plus/4" : emulator = cplus4_emulator : prefix = My.Settings.cplus4prefix
+            program = program + My.Settings.cplus4ext + My.Settings.cplus4postfix
+        ElseIf Applets_RadioButton.Checked = True Then
+            machine = "Apple" : emulator = apple_emulator : prefix = My.Settings.Appleprefix
+            program = My.Settings.CiderPressFile + My.Settings.Applepostfix
+        ElseIf Atarits_RadioButton.Checked = True Then
+            machine = "Atari" : emulator = atari_emulator : prefix = My.Settings.Atariprefix
+            program = program + My.Settings.Atariext + My.Settings.Ataripostfix
+        Else
+            machine = "Oric" : emulator = My.Settings.Oricemulator : prefix = My.Settings.Oricprefix
+            program = program + My.Settings.Oricext + My.Settings.Oricpostfix
+        End If
+        If emulator = Nothing Then
+            MsgBox(machine + " emulator needs to be set up in Settings", MsgBoxStyle.OkOnly, "Emulator Settings")
+            Return
+        End If
+        Shell(emulator + " " + prefix + " " + program, AppWinStyle.NormalFocus)
+    End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         generate_code()
     End Sub
@@ -538,6 +570,38 @@ Partial Public Class Form1
         End If
 
     End Function
+
+    ''' <summary>
+    ''' The order is the one save_object and the selection handlers rely on.
+    ''' </summary>
+    Private Sub load_object_types()
+        Object_Types_ListBox.Items.Clear()
+        Object_Types_ListBox.Items.AddRange(New Object() {"label", "simpletext", "numbox", "listbox", "button", "rectangle", "checkbox", "progressbar"})
+    End Sub
+
+    ''' <summary>
+    ''' The Commodore colours are cc65's COLOR_ names in colour-code order, so the name selected is
+    ''' the one written into the code. The colour area is put back as the Oric handler does it.
+    ''' </summary>
+    Private Sub comodorecolorbox()
+        Dim colours() As String = {"BLACK", "WHITE", "RED", "CYAN", "PURPLE", "GREEN", "BLUE", "YELLOW", "ORANGE", "BROWN", "LIGHTRED", "GRAY1", "GRAY2", "LIGHTGREEN", "LIGHTBLUE", "GRAY3"}
+        fgl_atari_ListBox.Visible = False
+        bgcolor_ListBox.Height = 260
+        bgcolor_ListBox.Location = New System.Drawing.Point(365, 40)
+        Label6.Text = "Text:"
+        Label8.Visible = False
+        color_ListBox.Visible = True
+        bgcolor_ListBox.Visible = True
+        Label6.Visible = True
+        Label7.Visible = True
+
+        color_ListBox.Items.Clear()
+        bgcolor_ListBox.Items.Clear()
+        color_ListBox.Items.AddRange(colours)
+        bgcolor_ListBox.Items.AddRange(colours)
+        color_ListBox.SelectedIndex = 1 ' default text is white
+        bgcolor_ListBox.SelectedIndex = 6 ' default bg is blue
+    End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim parts() As String = Nothing

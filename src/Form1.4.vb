@@ -193,6 +193,28 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' The Atari's 16 hues go into the text list, and its luminances into both background lists:
+    ''' generate_code multiplies the luminance index by 6, so the three steps are 0, 6 and 12.
+    ''' </summary>
+    Private Sub atari_colorbox()
+        Dim luminances() As String = {"0", "6", "12"}
+        color_ListBox.Items.Clear()
+        bgcolor_ListBox.Items.Clear()
+        fgl_atari_ListBox.Items.Clear()
+        color_ListBox.Items.AddRange(New Object() {"GRAY", "GOLD", "ORANGE", "RED-ORANGE", "PINK", "PURPLE", "PURPLE-BLUE", "BLUE", "BLUE 2", "LIGHT BLUE", "TURQUOISE", "GREEN-BLUE", "GREEN", "YELLOW-GREEN", "ORANGE-GREEN", "LIGHT ORANGE"})
+        bgcolor_ListBox.Items.AddRange(luminances)
+        fgl_atari_ListBox.Items.AddRange(luminances)
+        color_ListBox.SelectedIndex = 9 ' default hue is light blue
+        bgcolor_ListBox.SelectedIndex = 1
+        fgl_atari_ListBox.SelectedIndex = 2
+
+        Label6.Text = "Hue:"
+        bgcolor_ListBox.Height = 100 ' shortened so that the foreground list shows beneath it
+        fgl_atari_ListBox.Visible = True
+        Label8.Visible = True
+    End Sub
+
     Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
         'save code if wee gui not click else save for clipboard paste
 
@@ -494,7 +516,7 @@ Partial Public Class Form1
     Public Sub treeView1_NodeMouseDoubleClick(ByVal sender As Object,
                                           ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
 
-        CallBack_functions_Form3.Show()
+        CallBack_Button_Click(sender, e)
 
 
     End Sub

@@ -318,6 +318,18 @@ Partial Public Class Form1
         If callback_function Is Nothing Then callback_function = ""
 
     End Sub
+    ''' <summary>
+    ''' Asks the name as the Save handlers do; Cancel leaves "".
+    ''' </summary>
+    Private Sub get_project_name()
+        Project_Name = InputBox("Input Project Name", "New Project")
+    End Sub
+    ''' <summary>
+    ''' Empties every objects() slot, as Form1_Load's ReDim does.
+    ''' </summary>
+    Private Sub clear_all_objects()
+        ReDim objects(120)
+    End Sub
     Private Sub new_proj()
         ' An empty name, for example after a cancelled prompt, leaves the current project
         ' untouched.
