@@ -863,35 +863,35 @@ Partial Public Class Form1
     ''' Any change to the design clears the generated code so that stale output is never saved or
     ''' compiled.
     ''' </summary>
-    Private Sub x1_NumericUpDown_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub x1_NumericUpDown_ValueChanged(sender As Object, e As EventArgs) Handles x1_NumericUpDown.ValueChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub y1_NumericUpDown_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub y1_NumericUpDown_ValueChanged(sender As Object, e As EventArgs) Handles y1_NumericUpDown.ValueChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub x2_NumericUpDown_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub x2_NumericUpDown_ValueChanged(sender As Object, e As EventArgs) Handles x2_NumericUpDown.ValueChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub y2_NumericUpDown_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub y2_NumericUpDown_ValueChanged(sender As Object, e As EventArgs) Handles y2_NumericUpDown.ValueChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub title_TextBox_TextChanged(sender As Object, e As EventArgs)
+    Private Sub title_TextBox_TextChanged(sender As Object, e As EventArgs) Handles title_TextBox.TextChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub basetype_CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub basetype_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles basetype_CheckBox.CheckedChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub color_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub color_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles color_ListBox.SelectedIndexChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub menu_CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub menu_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles menu_CheckBox.CheckedChanged
         If menu_CheckBox.Checked = True Then
             MenuGroupBox.Visible = True
         Else
@@ -940,11 +940,11 @@ Partial Public Class Form1
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub menu_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub menu_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles menu_RadioButton.CheckedChanged
         code_TextBox.Text = ""
     End Sub
 
-    Private Sub window_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub window_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles window_RadioButton.CheckedChanged
         code_TextBox.Text = ""
     End Sub
 
@@ -952,15 +952,15 @@ Partial Public Class Form1
         InputBox("enter text")
     End Sub
 
-    Private Sub RunInEmulatorToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub RunInEmulatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RunInEmulatorToolStripMenuItem.Click
         run_emulator()
     End Sub
 
-    Private Sub CompileToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CompileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompileToolStripMenuItem.Click
         run_compiler()
     End Sub
 
-    Private Sub CC65FunctionRefToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CC65FunctionRefToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CC65FunctionRefToolStripMenuItem.Click
         Shell("C:\Program Files\Internet Explorer\iexplore.exe http://cc65.github.io/doc/funcref.html", 1)
     End Sub
 End Class

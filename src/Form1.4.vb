@@ -6,33 +6,33 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     
-    Private Sub CiderPressWebSiteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CiderPressWebSiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CiderPressWebSiteToolStripMenuItem.Click
 
         Call Shell("C:\Program Files\Internet Explorer\iexplore.exe www.a2ciderpress.com", 1)
     End Sub
 
-    Private Sub AppleWinToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AppleWinToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AppleWinToolStripMenuItem.Click
 
         Call Shell("C:\Program Files\Internet Explorer\iexplore.exe https://github.com/AppleWin/AppleWin", 1)
     End Sub
 
-    Private Sub AltirraAtariEmulatorToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AltirraAtariEmulatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AltirraAtariEmulatorToolStripMenuItem.Click
 
         Call Shell("C:\Program Files\Internet Explorer\iexplore.exe http://www.virtualdub.org/altirra.html", 1)
     End Sub
 
-    Private Sub ViceCommodoreEmulatorsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ViceCommodoreEmulatorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViceCommodoreEmulatorsToolStripMenuItem.Click
 
         Call Shell("C:\Program Files\Internet Explorer\iexplore.exe http://vice-emu.sourceforge.net/index.html#vice", 1)
 
     End Sub
 
-    Private Sub AboutRetroCIDEToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AboutRetroCIDEToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutRetroCIDEToolStripMenuItem.Click
 
         RCIDE_about.Show()
     End Sub
 
-    Private Sub SaveProjectToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveProjectToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveProjectToolStripMenuItem.Click
         'save project in ini
 
         If Project_Name = "" Then
@@ -47,7 +47,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
 
 
         MsgBox("Do you want to quit?")
@@ -55,7 +55,7 @@ Partial Public Class Form1
 
     End Sub
     
-    Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click
 
         OpenFileDialog1.InitialDirectory = My.Settings.sourcedir
         OpenFileDialog1.FileName = ("*.rci")
@@ -79,13 +79,13 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsToolStripMenuItem.Click
 
         Settings_form.Show()
 
     End Sub
 
-    Private Sub c64ts_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub c64ts_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles c64ts_RadioButton.CheckedChanged
 
         If c64ts_RadioButton.Checked = True Then
             c64_hdr_RadioButton.Checked = True
@@ -101,7 +101,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub c128ts_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub c128ts_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles c128ts_RadioButton.CheckedChanged
 
         If c128ts_RadioButton.Checked = True Then
             c64_hdr_RadioButton.Checked = True
@@ -118,7 +118,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub plus4ts_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub plus4ts_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles plus4ts_RadioButton.CheckedChanged
 
         If plus4ts_RadioButton.Checked = True Then
             cplus4_hdr_RadioButton.Checked = True
@@ -132,7 +132,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Applets_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Applets_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles Applets_RadioButton.CheckedChanged
 
         If Applets_RadioButton.Checked = True Then
             apple_hdr_RadioButton.Checked = True
@@ -160,7 +160,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Atarits_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Atarits_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles Atarits_RadioButton.CheckedChanged
 
         If Atarits_RadioButton.Checked = True Then
             atari_hdr_RadioButton.Checked = True
@@ -215,7 +215,7 @@ Partial Public Class Form1
         Label8.Visible = True
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
         'save code if wee gui not click else save for clipboard paste
 
         If WeeGUI_CheckBox.Checked = True Then
@@ -232,14 +232,14 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         'compile
         run_compiler()
 
 
     End Sub
 
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         'run emulator 
         run_emulator()
     End Sub
@@ -248,23 +248,23 @@ Partial Public Class Form1
     ''' Both the toolbar button and the Generate Code menu item call the same routine, so they
     ''' always produce the same output.
     ''' </summary>
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
         'generate code
         generate_code()
     End Sub
 
-    Private Sub GenerateCodeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub GenerateCodeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GenerateCodeToolStripMenuItem.Click
 
         generate_code()
     End Sub
 
-    Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
 
         Settings_form.Show()
 
     End Sub
 
-    Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs) Handles ToolStripButton6.Click
 
         'run ciderpress
         If My.Settings.CiderPress = Nothing Then
@@ -277,7 +277,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs) Handles ToolStripButton7.Click
 
         'run filezilla
         If My.Settings.FileZilla = Nothing Then
@@ -290,18 +290,18 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub TUICLibraryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TUICLibraryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TUICLibraryToolStripMenuItem.Click
 
         Call Shell("C:\Program Files\Internet Explorer\iexplore.exe https://sites.google.com/site/tuiclibrary/", 1)
 
     End Sub
 
-    Private Sub SaveCodeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveCodeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveCodeToolStripMenuItem.Click
 
         save_code()
     End Sub
 
-    Private Sub Button1_Click_3(sender As Object, e As EventArgs)
+    Private Sub Button1_Click_3(sender As Object, e As EventArgs) Handles AddMenu_Button.Click
         'add menu treeview
         Dim my_text As String
 
@@ -318,7 +318,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs)
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles AddSubItemButton.Click
 
         Dim my_text As String
 
@@ -350,7 +350,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub RemoveMenuButton_Click(sender As Object, e As EventArgs)
+    Private Sub RemoveMenuButton_Click(sender As Object, e As EventArgs) Handles RemoveMenuButton.Click
 
         If TreeView1.Nodes.Count = 0 Then
 
@@ -372,7 +372,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub RenameMenuButton_Click(sender As Object, e As EventArgs)
+    Private Sub RenameMenuButton_Click(sender As Object, e As EventArgs) Handles RenameMenuButton.Click
 
         Dim my_text As String
 
@@ -397,7 +397,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Cols80_CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Cols80_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles Cols80_CheckBox.CheckedChanged
 
         ' In 80 columns, x1 may go up to 75 and x2 up to 79. In 40 columns the limits are 35 and
         ' 39. In both cases x1 stays at least four columns below the furthest right edge.
@@ -425,7 +425,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs) Handles ToolStripButton8.Click
         'button to do it all
         ' generate_code(), save code in clipboard, run compiler, and run emulator
         ' for wee gui. else generate code, save to file, run compiler, and run emulator.
@@ -441,7 +441,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Oricts_RadioButton_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Oricts_RadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles Oricts_RadioButton.CheckedChanged
 
         If Oricts_RadioButton.Checked = True Then
             Oric_hdr_RadioButton.Checked = True
@@ -509,12 +509,12 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub EasyBuildToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EasyBuildToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EasyBuildToolStripMenuItem.Click
         do_all()
     End Sub
 
     Public Sub treeView1_NodeMouseDoubleClick(ByVal sender As Object,
-                                          ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+                                          ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseDoubleClick
 
         CallBack_Button_Click(sender, e)
 
@@ -584,7 +584,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Add_Object_Button_Click(sender As Object, e As EventArgs)
+    Private Sub Add_Object_Button_Click(sender As Object, e As EventArgs) Handles Add_Object_Button.Click
 
         If Object_Types_ListBox.Text = "" Then
             MsgBox("Please select an object type", , "Retro C IDE add object")

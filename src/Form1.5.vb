@@ -46,7 +46,7 @@ Partial Public Class Form1
     ''' numbox, 3 listbox, 4 button, 5 rectangle, 6 checkbox, 7 progressbar must match the type
     ''' strings tested in the edit and selection handlers.
     ''' </summary>
-    Private Sub Object_Types_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Object_Types_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Object_Types_ListBox.SelectedIndexChanged
         If Object_Types_ListBox.SelectedIndex = 0 Then
             prep_label(-1)
         Else
@@ -89,7 +89,7 @@ Partial Public Class Form1
     ''' A number box of width w can show at most w digits, so its maximum is 10^w - 1. For example,
     ''' width 3 gives 999. The current value is pulled down if it now exceeds that limit.
     ''' </summary>
-    Private Sub width_NumericUpDown_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub width_NumericUpDown_ValueChanged(sender As Object, e As EventArgs) Handles width_NumericUpDown.ValueChanged
         If Me.Object_Types_ListBox.SelectedIndex = 2 Then
             ' The Double result is converted to Decimal, which overflows once w exceeds 28.
             max_NumericUpDown.Maximum = 10 ^ width_NumericUpDown.Value - 1
@@ -103,7 +103,7 @@ Partial Public Class Form1
     ''' Objects_ListBox position i maps to objects(i + 1), so every lookup here adds 1 to
     ''' edit_index.
     ''' </summary>
-    Private Sub Edit_Object_Button_Click(sender As Object, e As EventArgs)
+    Private Sub Edit_Object_Button_Click(sender As Object, e As EventArgs) Handles Edit_Object_Button.Click
 
         If Me.Objects_ListBox.Items.Count = 0 Then
             MsgBox("There are not objects to edit", , "Retro C IDE")
@@ -174,7 +174,7 @@ Partial Public Class Form1
     ''' Caption, position and, for buttons, the default-quit flag are reloaded from the stored
     ''' object.
     ''' </summary>
-    Private Sub edit_cancel_Button_Click(sender As Object, e As EventArgs)
+    Private Sub edit_cancel_Button_Click(sender As Object, e As EventArgs) Handles edit_cancel_Button.Click
         Object_TextBox.Text = objects(edit_index + 1).caption
         Object_X_NumericUpDown.Value = objects(edit_index + 1).x
         Object_Y_NumericUpDown.Value = objects(edit_index + 1).y
@@ -195,7 +195,7 @@ Partial Public Class Form1
     ''' Checking this ties the callback to rci_quit and locks the box. Unchecking empties the box,
     ''' so any earlier callback name must be typed again.
     ''' </summary>
-    Private Sub object_default_quit_CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub object_default_quit_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles object_default_quit_CheckBox.CheckedChanged
         If object_default_quit_CheckBox.Checked = True Then
             callback_TextBox.Text = "rci_quit"
             callback_TextBox.Enabled = False
@@ -207,7 +207,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub edit_save_Button_Click(sender As Object, e As EventArgs)
+    Private Sub edit_save_Button_Click(sender As Object, e As EventArgs) Handles edit_save_Button.Click
 
         ' save_object writes the editor fields back into the same slot. The list entry is rebuilt
         ' as "type : caption" so it shows the new caption.
@@ -223,7 +223,24 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Objects_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs)
+    ''' <summary>
+    ''' The objects after the removed one move down a slot, so list entry i still stands at
+    ''' objects(i + 1).
+    ''' </summary>
+    Private Sub Remove_Object_Button_Click(sender As Object, e As EventArgs) Handles Remove_Object_Button.Click
+        Dim index As Integer = Objects_ListBox.SelectedIndex
+        If index = -1 Then
+            MsgBox("Please select an object to remove", , "Remove Object")
+            Exit Sub
+        End If
+        For i As Integer = index + 1 To Objects_ListBox.Items.Count - 1
+            objects(i) = objects(i + 1)
+        Next
+        objects(Objects_ListBox.Items.Count) = Nothing
+        Objects_ListBox.Items.RemoveAt(index)
+    End Sub
+
+    Private Sub Objects_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Objects_ListBox.SelectedIndexChanged
 
         ' While saving is set, selection changes in this list are ignored, so they do not reload
         ' objects into the editors.
@@ -296,7 +313,7 @@ Partial Public Class Form1
     Private Sub Button3_Click(sender As Object, e As EventArgs)
         save_menu_data()
     End Sub
-    Private Sub CallBack_Button_Click(sender As Object, e As EventArgs)
+    Private Sub CallBack_Button_Click(sender As Object, e As EventArgs) Handles CallBack_Button.Click
         If TreeView1.Nodes.Count = 0 Then
             MsgBox("Please add menu items",, "Retro C Ide")
             Exit Sub
@@ -343,14 +360,14 @@ Partial Public Class Form1
             ProjectName_TextBox.Text = Project_Name
         End If
     End Sub
-    Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click
         new_proj()
     End Sub
-    Private Sub NewToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub NewToolStripButton_Click(sender As Object, e As EventArgs) Handles NewToolStripButton.Click
         new_proj()
     End Sub
 
-    Private Sub User_code_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub User_code_CheckedChanged(sender As Object, e As EventArgs) Handles User_Code_CheckBox.CheckedChanged
         ' While a project is loading, setting this box must not open a file dialog.
         If loading = True Then Exit Sub
 
@@ -371,7 +388,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub User_Include_CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub User_Include_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles User_Include_CheckBox.CheckedChanged
         If loading = True Then Exit Sub
         code_TextBox.Text = ""
         If Me.User_Include_CheckBox.Checked = False Then
@@ -388,7 +405,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub WeeGUI_CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub WeeGUI_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles WeeGUI_CheckBox.CheckedChanged
         ' WeeGUI mode uses a fixed window from (1,1) to (78,22). The header-file, title, sub-item
         ' and callback controls are hidden, and the scratchpad takes their place above the code
         ' box.
@@ -432,7 +449,7 @@ Partial Public Class Form1
         SendKeys.Send(ChrW(16) & "-")
     End Sub
 
-    Private Sub SaveToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub SaveToolStripButton_Click(sender As Object, e As EventArgs) Handles SaveToolStripButton.Click
         ' InputBox returns "" on cancel as well as on empty input. Both abort the save.
         If Project_Name = "" Then
             Project_Name = InputBox("Input Project Name", "Retro C IDE - Project ")
@@ -444,7 +461,7 @@ Partial Public Class Form1
 
         save_Project()
     End Sub
-    Private Sub WeeGUIToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub WeeGUIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WeeGUIToolStripMenuItem.Click
         Shell("C:\Program Files\Internet Explorer\iexplore.exe https://github.com/blondie7575/WeeGUI/blob/master/Documentation.md", AppWinStyle.NormalFocus)
 
     End Sub
