@@ -435,6 +435,7 @@ Partial Public Class Form1
             System.IO.File.WriteAllText(SaveFileDialog1.FileName, L)
 
         Else
+            saving = False
             Exit Sub
         End If
 
@@ -443,10 +444,11 @@ Partial Public Class Form1
 
         If menu_CheckBox.Checked = True Then
             m = save_menu_data()
-
-            System.IO.File.AppendAllText(SaveFileDialog1.FileName, m)
-
         End If
+        ' The reader always expects a menu block ending in ^%, so a project without menus gets an
+        ' empty one.
+        If m = "" Then m = "^%" & crlf
+        System.IO.File.AppendAllText(SaveFileDialog1.FileName, m)
 
         n = Objects_ListBox.Items.Count
         S = ""
@@ -458,7 +460,7 @@ Partial Public Class Form1
             System.IO.File.AppendAllText(SaveFileDialog1.FileName, "^%")
 
             If WeeGUI_CheckBox.Checked Then
-                System.IO.File.WriteAllText(load_filename.Replace(".rci", ".scp"), scratchpad_TextBox.Text)
+                System.IO.File.WriteAllText(SaveFileDialog1.FileName.Replace(".rci", ".scp"), scratchpad_TextBox.Text)
             End If
 
         Else
@@ -474,13 +476,13 @@ Partial Public Class Form1
             System.IO.File.AppendAllText(SaveFileDialog1.FileName, "^%")
 
             If WeeGUI_CheckBox.Checked Then
-                System.IO.File.WriteAllText(load_filename.Replace(".rci", ".scp"), scratchpad_TextBox.Text)
+                System.IO.File.WriteAllText(SaveFileDialog1.FileName.Replace(".rci", ".scp"), scratchpad_TextBox.Text)
             End If
 
-            MsgBox("Project : " & SaveFileDialog1.FileName & " saved")
-            saving = False
-
         End If
+
+        MsgBox("Project : " & SaveFileDialog1.FileName & " saved")
+        saving = False
 
     End Sub
     ''' <summary>
@@ -604,13 +606,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim parts() As String = Nothing
-
-        Dim l1 As String
-        Dim crlf As String = vbCrLf
-        Dim is_node As Boolean
-        Dim node As TreeNode = Nothing
-
         ' loading stays 1 until the whole file has been read.
         loading = 1
 
@@ -635,6 +630,24 @@ Partial Public Class Form1
             ProjectName_TextBox.Text = Project_Name
             Exit Sub
         End If
+
+        read_project()
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the project in load_filename into the window: Form1_Load and File > Open Project both
+    ''' use it.
+    ''' </summary>
+    Private Sub read_project()
+        Dim parts() As String = Nothing
+
+        Dim l1 As String
+        Dim crlf As String = vbCrLf
+        Dim is_node As Boolean
+        Dim node As TreeNode = Nothing
+
+        loading = 1
 
         Dim allLines() As String = File.ReadAllLines(load_filename) ' Read file into an array
 
@@ -815,7 +828,7 @@ Partial Public Class Form1
 
         While quitflag <> 1
 
-            If menuln2(0) <> "" Then
+            If menuln1(0) <> "" Then
 
                 Objects_ListBox.Items.Add(menuln1(0))
                 ' Field positions match save_object_data: name, x, y, width, height, color, state,

@@ -55,7 +55,7 @@ Partial Public Class Form1
 
     End Sub
     
-    Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click
+    Private Sub OpenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
 
         OpenFileDialog1.InitialDirectory = My.Settings.sourcedir
         OpenFileDialog1.FileName = ("*.rci")
@@ -63,17 +63,10 @@ Partial Public Class Form1
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            Dim window As String = File.ReadAllText(OpenFileDialog1.FileName)
-            Dim result() As String = window.Split("|")
-
-            ' The .rci file is read as pipe-separated text, and only its first four fields are
-            ' used, as x1, y1, x2 and y2. A non-numeric field makes CInt throw. Fewer than four
-            ' fields makes the array index throw. A number outside the control's Minimum or
-            ' Maximum makes the NumericUpDown setter throw. None of these is caught here.
-            x1_NumericUpDown.Value = CInt(result(0))
-            y1_NumericUpDown.Value = CInt(result(1))
-            x2_NumericUpDown.Value = CInt(result(2))
-            y2_NumericUpDown.Value = CInt(result(3))
+            ' The current project is cleared as new_proj does, then read as at the start.
+            clear_project()
+            load_filename = OpenFileDialog1.FileName
+            read_project()
 
         End If
 

@@ -352,13 +352,16 @@ Partial Public Class Form1
         ' untouched.
         get_project_name()
         If Project_Name <> "" Then
-            code_TextBox.Text = ""
-            scratchpad_TextBox.Text = ""
-            Objects_ListBox.Items.Clear()
-            TreeView1.Nodes.Clear()
-            clear_all_objects()
+            clear_project()
             ProjectName_TextBox.Text = Project_Name
         End If
+    End Sub
+    Private Sub clear_project()
+        code_TextBox.Text = ""
+        scratchpad_TextBox.Text = ""
+        Objects_ListBox.Items.Clear()
+        TreeView1.Nodes.Clear()
+        clear_all_objects()
     End Sub
     Private Sub NewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewToolStripMenuItem.Click
         new_proj()
