@@ -826,7 +826,7 @@ Partial Public Class Form1
         ' ReDim clears all objects. Indexes 1 to 120 are used, filled in file order.
         ReDim objects(120)
 
-        While quitflag <> 1
+        While quitflag = 0
 
             If menuln1(0) <> "" Then
 

@@ -63,8 +63,10 @@ Partial Public Class Form1
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            ' The current project is cleared as new_proj does, then read as at the start.
+            ' The current project is cleared as new_proj does, and read from the start's target, C64,
+            ' so that every target handler finds the colour lists it expects.
             clear_project()
+            c64ts_RadioButton.Checked = True
             load_filename = OpenFileDialog1.FileName
             read_project()
 

@@ -14,13 +14,17 @@ Friend Module Program
         End Get
     End Property
 
-    ''' <summary>A project name skips the startup dialog, as one typed into it does.</summary>
-    Public Function Start(Optional name As String = "Test", Optional newFolder As Boolean = True) As Form1
+    ''' <summary>
+    ''' A project name skips the startup dialog, as one typed into it does; setup enters settings
+    ''' before the window takes its copies of them.
+    ''' </summary>
+    Public Function Start(Optional name As String = "Test", Optional newFolder As Boolean = True, Optional setup As Action = Nothing) As Form1
         If newFolder Then Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "rci-" & Guid.NewGuid().ToString("N"))).FullName
         For Each p As Configuration.SettingsProperty In Settings.Properties
             Settings(p.Name) = ""
         Next
         Settings.sourcedir = "."
+        If setup IsNot Nothing Then setup()
         Project_Name = name
         load_filename = ""
         callback_function = Nothing
