@@ -19,5 +19,8 @@ for t in c64:tuilib.O c128:tuilib128.o plus4:tuilibp4.o apple2enh:tuilibap.o ata
     cl65 -c -t "${t%%:*}" -o ".\\${t#*:}" "$root/stubs/tui/tuilib.c"
 done
 [ "$1" = "--prepare" ] && exit 0
+# The plus/4 compile line puts its switch, and so its -I, after the source file, where cl65 no
+# longer applies it to that file: cc65 finds the TUI headers through CC65_INC too.
+export CC65_INC="$root/stubs/tui"
 dotnet build "$root/src" -v q -nologo
 exec mono "$root/src/bin/Debug/net48/WindowsApplication1.exe"
