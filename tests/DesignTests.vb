@@ -8,14 +8,7 @@ Public Class DesignTests
     <Fact>
     Public Sub GenerateCodeWritesTheCProgramOfMenusCallbacksAndObjects()
         Using w = Start()
-            AddMenu(w, "File", "Open", "Quit")
-            SetCallback(w, w.TreeView1.Nodes(0).Nodes(1), "do_quit", "void do_quit(void *p) {" & NL & "    ((tgui_Window *)p)->quitflag = 1;" & NL & "}")
-            AddObject(w, "label", "Hello", 2, 3)
-            w.Object_Types_ListBox.SelectedItem = "button"
-            w.object_default_quit_CheckBox.Checked = True
-            AddObject(w, "button", "OK", 4, 5)
-            AddObject(w, "numbox", "n", 6, 7, width:=3)
-            AddObject(w, "listbox", "list", 8, 9, width:=4, height:=4)
+            AddDesign(w)
             w.GenerateCodeToolStripMenuItem.PerformClick()
             Dim code = w.code_TextBox.Text
             w.code_TextBox.Text = ""

@@ -75,6 +75,18 @@ Friend Module Program
         End Using
     End Sub
 
+    ''' <summary>A menu with a callback over several lines, and objects of four types.</summary>
+    Public Sub AddDesign(w As Form1)
+        AddMenu(w, "File", "Open", "Quit")
+        SetCallback(w, w.TreeView1.Nodes(0).Nodes(1), "do_quit", "void do_quit(void *p) {" & vbCrLf & "    ((tgui_Window *)p)->quitflag = 1;" & vbCrLf & "}")
+        AddObject(w, "label", "Hello", 2, 3)
+        w.Object_Types_ListBox.SelectedItem = "button"
+        w.object_default_quit_CheckBox.Checked = True
+        AddObject(w, "button", "OK", 4, 5)
+        AddObject(w, "numbox", "n", 6, 7, width:=3)
+        AddObject(w, "listbox", "list", 8, 9, width:=4, height:=4)
+    End Sub
+
     ''' <summary>The repository's root, where start.sh and stubs/ are.</summary>
     Public Function Root() As String
         Dim d = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)

@@ -76,16 +76,9 @@ Public Class ProjectTests
                 w.User_Include_CheckBox.Checked = True
                 w.User_Code_CheckBox.Checked = True
             End Using
-            AddMenu(w, "File", "Open", "Quit")
+            AddDesign(w)
             AddMenu(w, "Help", "About")
             SetCallback(w, w.TreeView1.Nodes(0), "on_file", "void on_file(void *p) {" & NL & "    p = p;" & NL & "}")
-            SetCallback(w, w.TreeView1.Nodes(0).Nodes(1), "do_quit", "void do_quit(void *p) {" & NL & "    ((tgui_Window *)p)->quitflag = 1;" & NL & "}")
-            AddObject(w, "label", "Hello", 2, 3)
-            w.Object_Types_ListBox.SelectedItem = "button"
-            w.object_default_quit_CheckBox.Checked = True
-            AddObject(w, "button", "OK", 4, 5)
-            AddObject(w, "numbox", "n", 6, 7, width:=3)
-            AddObject(w, "listbox", "list", 8, 9, width:=4, height:=4)
             AddObject(w, "checkbox", "Sound", 10, 11)
             saved = Snapshot(w)
             file = Save(w, "Full.rci")

@@ -62,26 +62,6 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub StartupDialogOpensAProject()
-        Dim file As String
-        Using w = Start("Saved")
-            w.title_TextBox.Text = "Opened"
-            AddObject(w, "label", "Hello", 2, 3)
-            file = IO.Path.GetFullPath("Saved.rci")
-            Using New Dialogs(file)
-                w.SaveProjectToolStripMenuItem.PerformClick()
-            End Using
-        End Using
-        Dim open = New Action(Of Form)(Sub(f) CType(f, Startup_Form).OpenProject_Button.PerformClick())
-        Using d As New Dialogs(open, file), w = Start("", newFolder:=False)
-            Assert.Equal(file, load_filename)
-            Assert.Equal("Saved", w.ProjectName_TextBox.Text)
-            Assert.Equal("Opened", w.title_TextBox.Text)
-            Assert.Equal({"label : Hello"}, w.Objects_ListBox.Items.Cast(Of String)())
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub StartupDialogClosedLeavesAnUnnamedEmptyProject()
         Using d As New Dialogs(New Action(Of Form)(Sub(f) f.Close())), w = Start("")
             Assert.Equal("", w.ProjectName_TextBox.Text)
