@@ -678,7 +678,6 @@ Partial Public Class Form1
         Height_Label.Visible = False
         Height_NumericUpDown.Visible = False
         Height_NumericUpDown.Value = 1
-        width_NumericUpDown.Value = 2
         width_NumericUpDown.Minimum = 1
         width_NumericUpDown.Maximum = 4
         width_NumericUpDown.Value = 2

@@ -5,7 +5,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Stored values are applied after the defaults, so an existing list box keeps its own size.
-    ''' Width's Minimum is set before any Value because a NumericUpDown throws
+    ''' Width's Minimum and Maximum are set before any Value because a NumericUpDown throws
     ''' ArgumentOutOfRangeException for a Value outside Minimum..Maximum. A saved width below 4
     ''' would throw too.
     ''' </summary>
@@ -23,6 +23,7 @@ Partial Public Class Form1
         Height_Label.Visible = True
         Height_NumericUpDown.Visible = True
         width_NumericUpDown.Minimum = 4
+        width_NumericUpDown.Maximum = 78
 
         Min_Label.Visible = False
         Min_NumericUpDown.Visible = False

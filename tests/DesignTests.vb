@@ -174,6 +174,23 @@ Public Class DesignTests
     End Sub
 
     <Fact>
+    Public Sub ListBoxAndNumberBoxSetTheWidthRangeBeforeTheWidth()
+        Using w = Start()
+            w.Object_Types_ListBox.SelectedItem = "listbox"
+            w.Object_Types_ListBox.SelectedItem = "numbox"
+            Assert.Equal({2D, 99D}, {w.width_NumericUpDown.Value, w.max_NumericUpDown.Value})
+            AddObject(w, "listbox", "list", 1, 1, width:=6)
+            AddObject(w, "numbox", "n", 1, 2)
+            Assert.Equal(6, objects(1).width)
+            w.Objects_ListBox.SelectedIndex = 1
+            w.Objects_ListBox.SelectedIndex = 0
+            Assert.Equal(6D, w.width_NumericUpDown.Value)
+            w.Objects_ListBox.SelectedIndex = 1
+            Assert.Equal({2D, 99D}, {w.width_NumericUpDown.Value, w.max_NumericUpDown.Value})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MenuTreeAddsSubItemsRenamesAndRemovesWithItsMessages()
         Using w = Start()
             w.menu_CheckBox.Checked = True
