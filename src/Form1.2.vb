@@ -74,11 +74,9 @@ Partial Public Class Form1
     End Sub
     Private Sub code_clipboard()
         Clipboard.Clear()
-        ' The scratchpad text and a "run" line are appended to the code box itself before copying,
-        ' so each call appends them again.
-        code_TextBox.Text += scratchpad_TextBox.Text + ControlChars.NewLine + "run" + ControlChars.NewLine
-        code_TextBox.SelectAll()
-        code_TextBox.Copy()
+        ' The scratchpad text and a "run" line follow the code on the clipboard only; the code box
+        ' keeps the code alone, so each copy is the same.
+        Clipboard.SetText(code_TextBox.Text + scratchpad_TextBox.Text + ControlChars.NewLine + "run" + ControlChars.NewLine)
 
     End Sub
     Private Sub generate_menu_functions()

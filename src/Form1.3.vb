@@ -162,7 +162,7 @@ Partial Public Class Form1
         If basetype_CheckBox.Checked = True Then
             local_code = local_code & "1"
         Else
-            local_code = local_code & sep & "0"
+            local_code = local_code & "0"
         End If
 
         ' The title is wrapped in quotes with an explicit \0 added to the C string.

@@ -110,6 +110,10 @@ Partial Public Class Form1
             MsgBox("There are not objects to edit", , "Retro C IDE")
             Exit Sub
         End If
+        If Me.Objects_ListBox.SelectedIndex = -1 Then
+            MsgBox("Please select an object to edit", , "Retro C IDE")
+            Exit Sub
+        End If
 
         ' Add, edit and remove are hidden until save or cancel, so only one edit is in progress.
         Me.Add_Object_Button.Visible = False

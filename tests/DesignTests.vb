@@ -27,6 +27,11 @@ Public Class DesignTests
                             "    showallobjects(win1);", code)
             Assert.Contains("    do {" & NL & "        processmenu(win1);" & NL & "    } while(win1->quitflag==0);" & NL & "    closewindow(win1);", code)
             Assert.EndsWith("}  //End Of main", code)
+
+            ' A project saved without the base type (the box is hidden) gives 0 in its place.
+            w.basetype_CheckBox.Checked = False
+            w.ToolStripButton4.PerformClick()
+            Assert.Contains("win1=newwindow(0, 0, 39, 23, COLOR_WHITE, 0, ""Window\0"");", w.code_TextBox.Text)
         End Using
     End Sub
 
@@ -105,8 +110,10 @@ Public Class DesignTests
             w.Objects_ListBox.SelectedIndex = -1
             Using d As New Dialogs()
                 w.Remove_Object_Button.PerformClick()
-                Assert.Equal({"Please select an object to remove"}, d.Messages)
+                w.Edit_Object_Button.PerformClick()
+                Assert.Equal({"Please select an object to remove", "Please select an object to edit"}, d.Messages)
             End Using
+            Assert.True(w.Edit_Object_Button.Visible)
             w.Objects_ListBox.SelectedIndex = 0
             w.Remove_Object_Button.PerformClick()
             Assert.Equal({"rectangle : B2", "simpletext : C"}, w.Objects_ListBox.Items.Cast(Of String)())
@@ -392,8 +399,9 @@ Public Class DesignTests
             w.ToolStripButton4.PerformClick()
             Dim basic = w.code_TextBox.Text
             w.ToolStripButton1.PerformClick()
-            Assert.Equal(basic & "11000 rem file" & NL & "run" & NL, w.code_TextBox.Text)
-            Assert.Equal(w.code_TextBox.Text, Clipboard.GetText())
+            w.ToolStripButton1.PerformClick()
+            Assert.Equal(basic, w.code_TextBox.Text)
+            Assert.Equal(basic & "11000 rem file" & NL & "run" & NL, Clipboard.GetText())
         End Using
     End Sub
 
