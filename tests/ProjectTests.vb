@@ -92,10 +92,16 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
-    Public Sub ProjectWithoutMenusOrObjectsOpensAgain()
-        Dim saved, file As String
+    Public Sub ProjectWithoutMenusOpensAgainWithAndWithoutObjects()
+        Dim saved, file, savedObjects, fileObjects As String
         Using w = Start("Plain")
             w.title_TextBox.Text = "Bare"
+            ' A cancelled save writes nothing and says nothing.
+            Using d As New Dialogs()
+                w.SaveProjectToolStripMenuItem.PerformClick()
+                Assert.Empty(d.Messages)
+            End Using
+            Assert.False(saving)
             saved = Snapshot(w)
             file = Save(w, "Plain.rci")
             ' After the save, selecting an object loads it into the editor again.
@@ -103,9 +109,14 @@ Public Class ProjectTests
             AddObject(w, "button", "B", 2, 2)
             w.Objects_ListBox.SelectedIndex = 0
             Assert.Equal("A", w.Object_TextBox.Text)
+            savedObjects = Snapshot(w)
+            fileObjects = Save(w, "Objects.rci")
         End Using
         Using w = OpenAtStart(file)
             Assert.Equal(saved, Snapshot(w))
+        End Using
+        Using w = OpenAtStart(fileObjects)
+            Assert.Equal(savedObjects, Snapshot(w))
         End Using
         Using w = OpenOverAnother(file)
             Assert.Equal(saved, Snapshot(w))
