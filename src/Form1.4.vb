@@ -50,8 +50,7 @@ Partial Public Class Form1
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
 
 
-        MsgBox("Do you want to quit?")
-        Me.Close()
+        If MsgBox("Do you want to quit?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Me.Close()
 
     End Sub
     
@@ -499,6 +498,8 @@ Partial Public Class Form1
             x1_NumericUpDown.Value = 0
             y1_NumericUpDown.Minimum = 0
             y1_NumericUpDown.Value = 0
+            y1_NumericUpDown.Maximum = 20
+            y2_NumericUpDown.Maximum = 24
 
 
         End If
@@ -647,7 +648,7 @@ Partial Public Class Form1
 
         width_NumericUpDown.Minimum = 1
         width_NumericUpDown.Maximum = x2_NumericUpDown.Value - x1_NumericUpDown.Value - 2
-        width_NumericUpDown.Value = 5
+        width_NumericUpDown.Value = Math.Min(5, width_NumericUpDown.Maximum)
 
         Min_Label.Visible = False
         Min_NumericUpDown.Visible = False

@@ -3,7 +3,8 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the modal dialogs that a step of the program opens, as a user would: the newest open
 ''' dialog takes the next answer (a text typed into its box and accepted, Nothing to cancel it, or
-''' an action on the form), except a message box, which is read into Messages and closed.
+''' an action on the form), except a message box, which is read into Messages and answered with
+''' its default button, as Enter does: OK, or Yes to a question.
 ''' </summary>
 Friend Class Dialogs
     Implements IDisposable
@@ -29,7 +30,7 @@ Friend Class Dialogs
             Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
             ' The dialog beneath the message box is still open and takes the next answer.
             answered.RemoveWhere(Function(x) x IsNot f)
-            f.DialogResult = DialogResult.OK
+            CType(f.AcceptButton, Button).PerformClick()
             Return
         End If
         Dim a As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
