@@ -103,10 +103,10 @@ Partial Public Class Form1
         For i = 1 To cnt
             If Not myTreenode.Tag Is Nothing Then
                 sa = Nothing
-                ' A tag holds two fields split on "~". Field 0 is the argument written into
+                ' A tag holds two fields split on the first "~". Field 0 is the argument written into
                 ' addmenu and addmenuitem, and field 1 is code appended here. A tag without "~"
                 ' has no sa(1) and throws.
-                sa = myTreenode.Tag.Split("~")
+                sa = myTreenode.Tag.Split(New Char() {"~"c}, 2)
                 If Not sa(1) = "" Then
                     str = sa(1)
                     code_TextBox.Text = code_TextBox.Text + str
@@ -125,7 +125,7 @@ Partial Public Class Form1
                 If Not cNode.Tag Is Nothing Then
                     Dim sa2() As String
                     sa2 = Nothing
-                    sa2 = cNode.Tag.split("~")
+                    sa2 = cNode.Tag.Split(New Char() {"~"c}, 2)
                     If Not sa2(1) = "" Then
                         ' Item code is followed by a line break, while top-level code at 113 is
                         ' appended without one.

@@ -32,6 +32,11 @@ Public Class DesignTests
             w.basetype_CheckBox.Checked = False
             w.ToolStripButton4.PerformClick()
             Assert.Contains("win1=newwindow(0, 0, 39, 23, COLOR_WHITE, 0, ""Window\0"");", w.code_TextBox.Text)
+
+            ' Callback code that holds "~" itself is written whole.
+            SetCallback(w, w.TreeView1.Nodes(0).Nodes(0), "do_open", "void do_open(void *p) { mask = ~mask; }")
+            w.ToolStripButton4.PerformClick()
+            Assert.Contains("void do_open(void *p) { mask = ~mask; }" & NL, w.code_TextBox.Text)
         End Using
     End Sub
 
