@@ -80,14 +80,14 @@ Partial Public Class Form1
 
     End Sub
     Private Sub generate_menu_functions()
-        Dim str, space As String
+        Dim str, crlf As String
         Dim i As Integer
         Dim cnt As Integer
         Dim myTreenode As TreeNode
         Dim cNode As TreeNode
         Dim sa() As String
         Dim totalnodes As Integer
-        space = ControlChars.NewLine
+        crlf = ControlChars.NewLine
         str = ""
 
         totalnodes = TreeView1.Nodes.Count
@@ -129,7 +129,7 @@ Partial Public Class Form1
                     If Not sa2(1) = "" Then
                         ' Item code is followed by a line break, while top-level code at 113 is
                         ' appended without one.
-                        str = str + sa2(1) + space
+                        str = str + sa2(1) + crlf
                     End If
                     code_TextBox.Text = code_TextBox.Text + str
                     str = ""
@@ -139,20 +139,20 @@ Partial Public Class Form1
             Next
             myTreenode = myTreenode.NextNode
         Next
-        str = str + space
+        str = str + crlf
         code_TextBox.Text = code_TextBox.Text + str
         str = ""
     End Sub
     Private Sub generate_menu_code()
-        Dim str, space, t1 As String
+        Dim str, crlf, TAB4 As String
         Dim i As Integer
         Dim cnt As Integer
         Dim myTreenode As TreeNode
         Dim cNode As TreeNode
         Dim totalnodes As Integer
         Dim viewname As String
-        space = ControlChars.NewLine
-        t1 = "    "
+        crlf = ControlChars.NewLine
+        TAB4 = "    "
         str = ""
         totalnodes = TreeView1.Nodes.Count
         If totalnodes <= 0 Then
@@ -165,15 +165,15 @@ Partial Public Class Form1
             viewname = myTreenode.Text
             ' "\0" is written literally into the C source as an escape, giving the string an
             ' explicit terminator.
-            str = str + t1 + "addmenu(win1, """ + viewname + "\0"","
+            str = str + TAB4 + "addmenu(win1, """ + viewname + "\0"","
 
             If myTreenode.Tag Is Nothing Then
-                str = str + "NULL);" + space
+                str = str + "NULL);" + crlf
             Else
                 Dim sa() As String
                 sa = Nothing
                 sa = myTreenode.Tag.Split("~")
-                str = str + sa(0) + ");" + space
+                str = str + sa(0) + ");" + crlf
             End If
             totalnodes = myTreenode.Nodes.Count
             If totalnodes > 0 Then
@@ -183,14 +183,14 @@ Partial Public Class Form1
             For j As Integer = 1 To cnt
                 ' Items name their menu by its zero-based index, i - 1. Item text carries a
                 ' trailing space before the literal \0.
-                str = str + t1 + "addmenuitem(win1, " & i - 1 & ", """ + cNode.Text + " \0"", "
+                str = str + TAB4 + "addmenuitem(win1, " & i - 1 & ", """ + cNode.Text + " \0"", "
                 If cNode.Tag Is Nothing Then
-                    str = str + "NULL);" + space
+                    str = str + "NULL);" + crlf
                 Else
                     Dim sa2() As String
                     sa2 = Nothing
                     sa2 = cNode.Tag.split("~")
-                    str = str + sa2(0) + ");" + space
+                    str = str + sa2(0) + ");" + crlf
                 End If
                 cNode = cNode.NextNode
             Next
@@ -198,14 +198,14 @@ Partial Public Class Form1
         Next
         code_TextBox.Text = code_TextBox.Text + str
         str = ""
-        str = str + t1 + "showmenu(win1);" + space
-        str = str + space
+        str = str + TAB4 + "showmenu(win1);" + crlf
+        str = str + crlf
         code_TextBox.Text = code_TextBox.Text + str
         str = ""
     End Sub
 
     Private Sub generate_basicmenu_code()
-        Dim str, c1, c2 As String
+        Dim str, crlf, sep As String
         Dim i As Integer
         Dim cnt As Integer
         Dim myTreenode As TreeNode
@@ -214,8 +214,8 @@ Partial Public Class Form1
         Dim vstart As Integer = 15
         Dim vinc As Integer = 20
         Dim vcbnumber As Integer
-        c1 = ControlChars.NewLine
-        c2 = ", "
+        crlf = ControlChars.NewLine
+        sep = ", "
         str = ""
         totalnodes = TreeView1.Nodes.Count
         If totalnodes < 1 Then
@@ -233,11 +233,11 @@ Partial Public Class Form1
             vcbnumber = 10000 + (1000 * viewctr)
             ' Menu buttons are numbered from 60020 and placed 15 columns apart, at columns 1, 16,
             ' 31 and so on, all on row y1. vstart is passed as the button width.
-            str += (60000 + vinc).ToString + " &BUTTN(" + viewctr.ToString + c2 + ((vinc - 20) * 15 + 1).ToString + c2 + y1_NumericUpDown.Value.ToString + c2 + vstart.ToString + c2 + vcbnumber.ToString + ",""" + myTreenode.Text + """)" + c1
+            str += (60000 + vinc).ToString + " &BUTTN(" + viewctr.ToString + sep + ((vinc - 20) * 15 + 1).ToString + sep + y1_NumericUpDown.Value.ToString + sep + vstart.ToString + sep + vcbnumber.ToString + ",""" + myTreenode.Text + """)" + crlf
             vinc += 1
             vcbnumber = 10000 + (1000 * viewctr)
-            str += (vcbnumber).ToString + " rem callback view " + viewctr.ToString + c1
-            str += (vcbnumber + 999).ToString + " RETURN" + c1
+            str += (vcbnumber).ToString + " rem callback view " + viewctr.ToString + crlf
+            str += (vcbnumber + 999).ToString + " RETURN" + crlf
             myTreenode = myTreenode.NextNode
         Next
         code_TextBox.Text = code_TextBox.Text + str
@@ -250,32 +250,32 @@ Partial Public Class Form1
         create_var = Chr(65 + view)
     End Function
     Private Sub generate_basic()
-        Dim str, c1, c2 As String
+        Dim str, crlf, sep As String
         Dim i, j As Integer
         Dim labelline As Integer
         Dim elementline, vcbnumber As Integer
         Dim returnblank As Boolean = False
         Dim vararray As String = ""
-        c2 = ", "
-        c1 = ControlChars.NewLine
+        sep = ", "
+        crlf = ControlChars.NewLine
         str = ""
 
-        str += "10  print chr$(4)" + """brun weegui""" + c1
-        str += "15 gosub 60000 : gosub 60300" + c1
+        str += "10  print chr$(4)" + """brun weegui""" + crlf
+        str += "15 gosub 60000 : gosub 60300" + crlf
 
         'line 60000 top of the elements locations
-        str += "60000 REM VIEWS (controls)" + c1
-        str += "60101 & sel(0)" + c1
+        str += "60000 REM VIEWS (controls)" + crlf
+        str += "60101 & sel(0)" + crlf
 
         'line 60300 top of the labels locations
-        str += "60300 REM LABELS" + c1
-        str += "60301 & sel(0)" + c1
+        str += "60300 REM LABELS" + crlf
+        str += "60301 & sel(0)" + crlf
 
         labelline = 60005
 
         ' Width and height count both edges, so x1 = 2 and x2 = 41 give 40. Both sizes are passed
         ' twice.
-        str += labelline.ToString + " &WINDW(0,1," + x1_NumericUpDown.Value.ToString + c2 + y1_NumericUpDown.Value.ToString + c2 + (x2_NumericUpDown.Value - x1_NumericUpDown.Value + 1).ToString + c2 + (y2_NumericUpDown.Value - y1_NumericUpDown.Value + 1).ToString + c2 + (x2_NumericUpDown.Value - x1_NumericUpDown.Value + 1).ToString + c2 + (y2_NumericUpDown.Value - y1_NumericUpDown.Value + 1).ToString + ")" + c1
+        str += labelline.ToString + " &WINDW(0,1," + x1_NumericUpDown.Value.ToString + sep + y1_NumericUpDown.Value.ToString + sep + (x2_NumericUpDown.Value - x1_NumericUpDown.Value + 1).ToString + sep + (y2_NumericUpDown.Value - y1_NumericUpDown.Value + 1).ToString + sep + (x2_NumericUpDown.Value - x1_NumericUpDown.Value + 1).ToString + sep + (y2_NumericUpDown.Value - y1_NumericUpDown.Value + 1).ToString + ")" + crlf
 
         ' Assigning rather than appending starts every generation with an empty code box.
         code_TextBox.Text = str
@@ -302,23 +302,23 @@ Partial Public Class Form1
                     ' set nor clear it.
                     If returnblank = True Then
                         elementline = elementline + 1
-                        str = str + elementline.ToString + " & sel(0)" + c1
+                        str = str + elementline.ToString + " & sel(0)" + crlf
                         returnblank = False
                     End If
                     elementline = elementline + 1
-                    str = str + elementline.ToString + " & cursr(" + objects(j).x.ToString + c2 + objects(j).y.ToString + ") : "
-                    str = str + "& PRINT(""" + objects(j).caption + """)" + c1
+                    str = str + elementline.ToString + " & cursr(" + objects(j).x.ToString + sep + objects(j).y.ToString + ") : "
+                    str = str + "& PRINT(""" + objects(j).caption + """)" + crlf
                     code_TextBox.Text += str
                     str = ""
 
                 ElseIf objects(j).type = "rectangle" Then
                     If returnblank = True Then
                         elementline = elementline + 1
-                        str = str + elementline.ToString + " & sel(0)" + c1
+                        str = str + elementline.ToString + " & sel(0)" + crlf
                         returnblank = False
                     End If
                     elementline = elementline + 1
-                    str = str + elementline.ToString + " & draw(" + objects(j).x.ToString + c2 + objects(j).y.ToString + c2 + objects(j).width.ToString + c2 + objects(j).height.ToString + ")" + c1
+                    str = str + elementline.ToString + " & draw(" + objects(j).x.ToString + sep + objects(j).y.ToString + sep + objects(j).width.ToString + sep + objects(j).height.ToString + ")" + crlf
                     code_TextBox.Text += str
                     str = ""
                 ElseIf objects(j).type = "checkbox" Then
@@ -326,25 +326,25 @@ Partial Public Class Form1
                     vcbnumber = 10000 + (viewctr * 1000)
                     If returnblank = True Then
                         labelline = labelline + 1
-                        str = str + labelline.ToString + " & sel(0)" + c1
+                        str = str + labelline.ToString + " & sel(0)" + crlf
                         returnblank = False
 
                     End If
                     labelline = labelline + 1
-                    str += labelline.ToString + " & chkbx(" + viewctr.ToString + c2 + objects(j).x.ToString + c2 + objects(j).y.ToString + c2 + """" + objects(j).caption + """)" + c1
+                    str += labelline.ToString + " & chkbx(" + viewctr.ToString + sep + objects(j).x.ToString + sep + objects(j).y.ToString + sep + """" + objects(j).caption + """)" + crlf
                     labelline = labelline + 1
                     ' The checkbox callback at vcbnumber flips V? between 0 and 1. For example, id
                     ' 2 toggles VC within 12000 to 12999.
-                    str += labelline.ToString + " &sel(" + viewctr.ToString + "): &STACT(" + vcbnumber.ToString + ")" + c1
+                    str += labelline.ToString + " &sel(" + viewctr.ToString + "): &STACT(" + vcbnumber.ToString + ")" + crlf
                     code_TextBox.Text += str
                     str = ""
                     vararray = "V" + create_var(viewctr)
 
-                    str += vcbnumber.ToString + " rem view callback toggle chkbx value" + viewctr.ToString + c1
-                    str += (vcbnumber + 10).ToString + "if " + vararray + "= 0 then " + vararray + "= 1 :goto" + (vcbnumber + 30).ToString + c1
-                    str += (vcbnumber + 20).ToString + vararray + "=0" + c1
-                    str += (vcbnumber + 30).ToString + "rem add user beginning code here" + c1
-                    str += (vcbnumber + 999).ToString + " Return" + c1
+                    str += vcbnumber.ToString + " rem view callback toggle chkbx value" + viewctr.ToString + crlf
+                    str += (vcbnumber + 10).ToString + "if " + vararray + "= 0 then " + vararray + "= 1 :goto" + (vcbnumber + 30).ToString + crlf
+                    str += (vcbnumber + 20).ToString + vararray + "=0" + crlf
+                    str += (vcbnumber + 30).ToString + "rem add user beginning code here" + crlf
+                    str += (vcbnumber + 999).ToString + " Return" + crlf
                     code_TextBox.Text += str
                     str = ""
 
@@ -352,7 +352,7 @@ Partial Public Class Form1
                 ElseIf objects(j).type = "progressbar" Then
                     viewctr += 1
                     labelline = labelline + 1
-                    str += labelline.ToString + " & prog(" + viewctr.ToString + c2 + objects(j).x.ToString + c2 + objects(j).y.ToString + c2 + objects(j).width.ToString + ")" + c1
+                    str += labelline.ToString + " & prog(" + viewctr.ToString + sep + objects(j).x.ToString + sep + objects(j).y.ToString + sep + objects(j).width.ToString + ")" + crlf
                     code_TextBox.Text += str
                     str = ""
                     returnblank = True
@@ -364,9 +364,9 @@ Partial Public Class Form1
                     labelline = labelline + 1
                     ' The button goes at x + width + 3, one row below the stored y, using the
                     ' stored width.
-                    str += labelline.ToString + " &BUTTN(" + viewctr.ToString + c2 + (objects(j).x + objects(j).width + 3).ToString + c2 + i.ToString + c2 + objects(j).width.ToString + c2 + vcbnumber.ToString + c2 + """" + objects(j).caption + """)" + c1
-                    str += vcbnumber.ToString + " REM view callback " + viewctr.ToString + c1
-                    str += (vcbnumber + 999).ToString + " RETUrn" + c1
+                    str += labelline.ToString + " &BUTTN(" + viewctr.ToString + sep + (objects(j).x + objects(j).width + 3).ToString + sep + i.ToString + sep + objects(j).width.ToString + sep + vcbnumber.ToString + sep + """" + objects(j).caption + """)" + crlf
+                    str += vcbnumber.ToString + " REM view callback " + viewctr.ToString + crlf
+                    str += (vcbnumber + 999).ToString + " RETUrn" + crlf
                     code_TextBox.Text += str
                     str = ""
                 ElseIf objects(j).type = "numbox" Then
@@ -377,32 +377,32 @@ Partial Public Class Form1
                     labelline = labelline + 1
                     ' The arrows are one character wide, at x + width + 3 and x + width + 6, one
                     ' row below y.
-                    str += labelline.ToString + " &BUTTN(" + viewctr.ToString + c2 + (objects(j).x + objects(j).width + 3).ToString + c2 + i.ToString + c2 + "1," + vcbnumber.ToString + c2 + """" + "<" + """)" + c1
+                    str += labelline.ToString + " &BUTTN(" + viewctr.ToString + sep + (objects(j).x + objects(j).width + 3).ToString + sep + i.ToString + sep + "1," + vcbnumber.ToString + sep + """" + "<" + """)" + crlf
                     ' A number box takes two view ids, one per arrow, but both callbacks use the
                     ' variable named from the first id. For example, ids 3 and 4 share VD, with
                     ' "<" at 13000 and ">" at 14000.
                     vararray = "V" + create_var(viewctr)
                     ' "<" lowers the value and stops at state, while ">" raises it and stops at
                     ' height. After each change the value is reprinted at (x, y).
-                    str += vcbnumber.ToString + " IF " + vararray + "=" + objects(j).state.ToString + " THEN " + (vcbnumber + 10).ToString + c1
-                    str += (vcbnumber + 5).ToString + " " + vararray + " = " + vararray + "-1: &sel(0) : &cursr(" + objects(j).x.ToString + c2 + (i - 1).ToString + ") :" + vararray + "$=str$(" + vararray + ")+" + """ """ + " :   & print(" + vararray + "$)" + c1
-                    str += (vcbnumber + 10).ToString + " RETURN" + c1
+                    str += vcbnumber.ToString + " IF " + vararray + "=" + objects(j).state.ToString + " THEN " + (vcbnumber + 10).ToString + crlf
+                    str += (vcbnumber + 5).ToString + " " + vararray + " = " + vararray + "-1: &sel(0) : &cursr(" + objects(j).x.ToString + sep + (i - 1).ToString + ") :" + vararray + "$=str$(" + vararray + ")+" + """ """ + " :   & print(" + vararray + "$)" + crlf
+                    str += (vcbnumber + 10).ToString + " RETURN" + crlf
                     viewctr += 1
                     vcbnumber = 10000 + (viewctr * 1000)
 
                     labelline = labelline + 1
-                    str += labelline.ToString + " &BUTTN(" + viewctr.ToString + c2 + (objects(j).x + objects(j).width + 6).ToString + c2 + i.ToString + c2 + "1," + vcbnumber.ToString + c2 + """" + ">" + """)" + c1
+                    str += labelline.ToString + " &BUTTN(" + viewctr.ToString + sep + (objects(j).x + objects(j).width + 6).ToString + sep + i.ToString + sep + "1," + vcbnumber.ToString + sep + """" + ">" + """)" + crlf
                     returnblank = True
 
                     labelline = labelline + 1
 
                     ' Sets the starting value from data and prints it once during setup.
-                    str += labelline.ToString + vararray + "=" + objects(j).data + ": &sel(0) : &cursr(" + objects(j).x.ToString + c2 + (i - 1).ToString + ") :" + vararray + "$= str$(" + vararray + ")+" + """ """ + " : & print(" + vararray + "$)" + c1
+                    str += labelline.ToString + vararray + "=" + objects(j).data + ": &sel(0) : &cursr(" + objects(j).x.ToString + sep + (i - 1).ToString + ") :" + vararray + "$= str$(" + vararray + ")+" + """ """ + " : & print(" + vararray + "$)" + crlf
 
-                    str += vcbnumber.ToString + " IF " + vararray + "=" + objects(j).height.ToString + " THEN " + (vcbnumber + 10).ToString + c1
-                    str += (vcbnumber + 5).ToString + " " + vararray + " = " + vararray + "+1: &sel(0) : &cursr(" + objects(j).x.ToString + c2 + (i - 1).ToString + ") : " + vararray + "$= str$(" + vararray + ")+" + """ """ + " : & print(" + vararray + "$)" + c1
+                    str += vcbnumber.ToString + " IF " + vararray + "=" + objects(j).height.ToString + " THEN " + (vcbnumber + 10).ToString + crlf
+                    str += (vcbnumber + 5).ToString + " " + vararray + " = " + vararray + "+1: &sel(0) : &cursr(" + objects(j).x.ToString + sep + (i - 1).ToString + ") : " + vararray + "$= str$(" + vararray + ")+" + """ """ + " : & print(" + vararray + "$)" + crlf
 
-                    str += (vcbnumber + 10).ToString + " RETURN" + c1
+                    str += (vcbnumber + 10).ToString + " RETURN" + crlf
 
                     code_TextBox.Text += str
                     str = ""
@@ -414,20 +414,20 @@ Partial Public Class Form1
         ' Each section ends with a RETURN ten lines past its last entry. For example, a last
         ' control at 60105 returns at 60115.
         labelline = labelline + 10
-        str = labelline.ToString + " return" + c1
-        str += (elementline + 10).ToString + " RETURN" + c1
+        str = labelline.ToString + " return" + crlf
+        str += (elementline + 10).ToString + " RETURN" + crlf
         code_TextBox.Text += str
         str = ""
-        str += "100  REM RUN LOOP" + c1
+        str += "100  REM RUN LOOP" + crlf
         ' Only keys 27, 9 and 13 are handled. Any other key just loops back to 100.
-        str += "110  & GET(A%)" + c1
-        str += "160  IF A% = 27 THEN  & FOCP" + c1
-        str += "170  If A% = 9 Then  & FOCN" + c1
-        str += "180  IF A% = 13 THEN  & ACT" + c1
-        str += "199 GOTO 100" + c1
+        str += "110  & GET(A%)" + crlf
+        str += "160  IF A% = 27 THEN  & FOCP" + crlf
+        str += "170  If A% = 9 Then  & FOCN" + crlf
+        str += "180  IF A% = 13 THEN  & ACT" + crlf
+        str += "199 GOTO 100" + crlf
         code_TextBox.Text += str
         str = ""
-        code_TextBox.Text += str + c1
+        code_TextBox.Text += str + crlf
 
     End Sub
 

@@ -585,7 +585,7 @@ Partial Public Class Form1
     ''' The Commodore colours are cc65's COLOR_ names in colour-code order, so the name selected is
     ''' the one written into the code. The colour area is put back as the Oric handler does it.
     ''' </summary>
-    Private Sub comodorecolorbox()
+    Private Sub commodore_colorbox()
         Dim colours() As String = {"BLACK", "WHITE", "RED", "CYAN", "PURPLE", "GREEN", "BLUE", "YELLOW", "ORANGE", "BROWN", "LIGHTRED", "GRAY1", "GRAY2", "LIGHTGREEN", "LIGHTBLUE", "GRAY3"}
         fgl_atari_ListBox.Visible = False
         bgcolor_ListBox.Height = 260
@@ -609,7 +609,7 @@ Partial Public Class Form1
         ' loading stays 1 until the whole file has been read.
         loading = 1
 
-        comodorecolorbox()
+        commodore_colorbox()
 
         c64_emulator = My.Settings.c64emulator
         c128_emulator = My.Settings.c128emulator

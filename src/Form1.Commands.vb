@@ -89,7 +89,7 @@ Partial Public Class Form1
             ' Cleared for the same reason as on the Apple target, so that an earlier header is not
             ' carried into new code.
             code_TextBox.Text = ""
-            Call comodorecolorbox()
+            Call commodore_colorbox()
         End If
 
 
@@ -105,7 +105,7 @@ Partial Public Class Form1
             x1_NumericUpDown.Maximum = 75
             x2_NumericUpDown.Maximum = 79
 
-            Call comodorecolorbox()
+            Call commodore_colorbox()
             c64_hdr_RadioButton.Text = "#include <tuilib128.h>"
             code_TextBox.Text = ""
         End If
@@ -120,7 +120,7 @@ Partial Public Class Form1
             Cols80_CheckBox.Enabled = False
 
 
-            Call comodorecolorbox()
+            Call commodore_colorbox()
             code_TextBox.Text = ""
         End If
 
@@ -295,7 +295,7 @@ Partial Public Class Form1
         save_code()
     End Sub
 
-    Private Sub Button1_Click_3(sender As Object, e As EventArgs) Handles AddMenu_Button.Click
+    Private Sub AddMenu_Button_Click(sender As Object, e As EventArgs) Handles AddMenu_Button.Click
         'add menu treeview
         Dim my_text As String
 
@@ -312,7 +312,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles AddSubItemButton.Click
+    Private Sub AddSubItemButton_Click(sender As Object, e As EventArgs) Handles AddSubItemButton.Click
 
         Dim my_text As String
 
