@@ -59,7 +59,6 @@ Partial Public Class Form1
         System.IO.File.WriteAllText(My.Settings.sourcedir + "\" + "comprci.bat", compline)
     End Sub
     Private Sub save_code()
-        Dim str As String
         ' An empty code box also matches Nothing here.
         If code_TextBox.Text = Nothing Then
             MsgBox("There is no code in the code box", MsgBoxStyle.OkOnly, "Code Message")
@@ -67,8 +66,7 @@ Partial Public Class Form1
         End If
         SaveFileDialog1.FileName = Project_Name + ".c"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            str = Me.code_TextBox.Text
-            System.IO.File.WriteAllText(SaveFileDialog1.FileName, str)
+            System.IO.File.WriteAllText(SaveFileDialog1.FileName, Me.code_TextBox.Text)
         End If
 
     End Sub
@@ -80,7 +78,7 @@ Partial Public Class Form1
 
     End Sub
     Private Sub generate_menu_functions()
-        Dim str, crlf As String
+        Dim crlf As String
         Dim i As Integer
         Dim cnt As Integer
         Dim myTreenode As TreeNode
@@ -88,7 +86,6 @@ Partial Public Class Form1
         Dim sa() As String
         Dim totalnodes As Integer
         crlf = ControlChars.NewLine
-        str = ""
 
         totalnodes = TreeView1.Nodes.Count
         If totalnodes <= 0 Then
@@ -102,15 +99,12 @@ Partial Public Class Form1
         ' walked.
         For i = 1 To cnt
             If Not myTreenode.Tag Is Nothing Then
-                sa = Nothing
                 ' A tag holds two fields split on the first "~". Field 0 is the argument written into
                 ' addmenu and addmenuitem, and field 1 is code appended here. A tag without "~"
                 ' has no sa(1) and throws.
                 sa = myTreenode.Tag.Split(New Char() {"~"c}, 2)
                 If Not sa(1) = "" Then
-                    str = sa(1)
-                    code_TextBox.Text = code_TextBox.Text + str
-                    str = ""
+                    code_TextBox.Text = code_TextBox.Text + sa(1)
                 End If
 
             End If
@@ -123,25 +117,19 @@ Partial Public Class Form1
             cnt = totalnodes
             For j As Integer = 1 To cnt
                 If Not cNode.Tag Is Nothing Then
-                    Dim sa2() As String
-                    sa2 = Nothing
-                    sa2 = cNode.Tag.Split(New Char() {"~"c}, 2)
+                    Dim sa2() As String = cNode.Tag.Split(New Char() {"~"c}, 2)
                     If Not sa2(1) = "" Then
-                        ' Item code is followed by a line break, while top-level code at 113 is
+                        ' Item code is followed by a line break, while top-level code above is
                         ' appended without one.
-                        str = str + sa2(1) + crlf
+                        code_TextBox.Text = code_TextBox.Text + sa2(1) + crlf
                     End If
-                    code_TextBox.Text = code_TextBox.Text + str
-                    str = ""
                 End If
 
                 cNode = cNode.NextNode
             Next
             myTreenode = myTreenode.NextNode
         Next
-        str = str + crlf
-        code_TextBox.Text = code_TextBox.Text + str
-        str = ""
+        code_TextBox.Text = code_TextBox.Text + crlf
     End Sub
     Private Sub generate_menu_code()
         Dim str, crlf, TAB4 As String
@@ -170,9 +158,7 @@ Partial Public Class Form1
             If myTreenode.Tag Is Nothing Then
                 str = str + "NULL);" + crlf
             Else
-                Dim sa() As String
-                sa = Nothing
-                sa = myTreenode.Tag.Split("~")
+                Dim sa() As String = myTreenode.Tag.Split("~")
                 str = str + sa(0) + ");" + crlf
             End If
             totalnodes = myTreenode.Nodes.Count
@@ -187,9 +173,7 @@ Partial Public Class Form1
                 If cNode.Tag Is Nothing Then
                     str = str + "NULL);" + crlf
                 Else
-                    Dim sa2() As String
-                    sa2 = Nothing
-                    sa2 = cNode.Tag.split("~")
+                    Dim sa2() As String = cNode.Tag.Split("~")
                     str = str + sa2(0) + ");" + crlf
                 End If
                 cNode = cNode.NextNode
@@ -197,11 +181,9 @@ Partial Public Class Form1
             myTreenode = myTreenode.NextNode
         Next
         code_TextBox.Text = code_TextBox.Text + str
-        str = ""
-        str = str + TAB4 + "showmenu(win1);" + crlf
+        str = TAB4 + "showmenu(win1);" + crlf
         str = str + crlf
         code_TextBox.Text = code_TextBox.Text + str
-        str = ""
     End Sub
 
     Private Sub generate_basicmenu_code()
@@ -209,7 +191,6 @@ Partial Public Class Form1
         Dim i As Integer
         Dim cnt As Integer
         Dim myTreenode As TreeNode
-        Dim cNode As TreeNode
         Dim totalnodes As Integer
         Dim vstart As Integer = 15
         Dim vinc As Integer = 20
@@ -223,7 +204,6 @@ Partial Public Class Form1
         End If
         cnt = totalnodes
         myTreenode = TreeView1.Nodes(0)
-        cNode = Nothing
         For i = 1 To cnt
             ' From the fifth menu on, the width grows from 15 to 18, but the column step stays 15.
             If i = 5 Then
@@ -235,14 +215,11 @@ Partial Public Class Form1
             ' 31 and so on, all on row y1. vstart is passed as the button width.
             str += (60000 + vinc).ToString + " &BUTTN(" + viewctr.ToString + sep + ((vinc - 20) * 15 + 1).ToString + sep + y1_NumericUpDown.Value.ToString + sep + vstart.ToString + sep + vcbnumber.ToString + ",""" + myTreenode.Text + """)" + crlf
             vinc += 1
-            vcbnumber = 10000 + (1000 * viewctr)
-            str += (vcbnumber).ToString + " rem callback view " + viewctr.ToString + crlf
+            str += vcbnumber.ToString + " rem callback view " + viewctr.ToString + crlf
             str += (vcbnumber + 999).ToString + " RETURN" + crlf
             myTreenode = myTreenode.NextNode
         Next
         code_TextBox.Text = code_TextBox.Text + str
-        str = ""
-        str = ""
     End Sub
     Private Function create_var(ByVal view As Integer)
         ' Turns a view id into one letter: id 0 gives "A" and id 3 gives "D", hence "VD". Only ids
@@ -287,12 +264,10 @@ Partial Public Class Form1
         viewctr = 0
         ' basicmenu code here
         generate_basicmenu_code()
-        code_TextBox.Text += str
         'end basicmenu code here
         labelline = 60101
         elementline = 60301
 
-        str = ""
         If Objects_ListBox.Items.Count > 0 Then
             ' objects is read from index 1 up to the list box count.
             For j = 1 To Objects_ListBox.Items.Count
@@ -425,8 +400,6 @@ Partial Public Class Form1
         str += "170  If A% = 9 Then  & FOCN" + crlf
         str += "180  IF A% = 13 THEN  & ACT" + crlf
         str += "199 GOTO 100" + crlf
-        code_TextBox.Text += str
-        str = ""
         code_TextBox.Text += str + crlf
 
     End Sub

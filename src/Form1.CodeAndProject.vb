@@ -1,12 +1,7 @@
 Option Explicit On
 
 Imports System.IO
-Imports System.Reflection.Emit.OpCodes
-Imports WindowsApplication1.Form1
 Imports WindowsApplication1.Module2.GlobalVariables
-Imports System.Windows.Forms
-
-Imports System.CodeDom.Compiler
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -109,7 +104,6 @@ Partial Public Class Form1
 
         code_TextBox.Text = code_TextBox.Text & local_code
 
-        local_code = ""
         local_code = crlf & crlf & crlf
 
         local_code = local_code & "void main() {" & crlf & crlf 'Start of main
@@ -166,7 +160,7 @@ Partial Public Class Form1
         End If
 
         ' The title is wrapped in quotes with an explicit \0 added to the C string.
-        local_code = local_code & sep & chr(34) & title_TextBox.Text & chr(92) & "0" & chr(34) & ");" & crlf & crlf
+        local_code = local_code & sep & ControlChars.Quote & title_TextBox.Text & Chr(92) & "0" & ControlChars.Quote & ");" & crlf & crlf
 
         code_TextBox.Text = code_TextBox.Text & local_code
 
@@ -198,8 +192,8 @@ Partial Public Class Form1
                     local_code = local_code & "p4color(COLOR_" & color_ListBox.Text & "), "
                 End If
                 local_code = local_code & objects(obj_num).state & ", "
-                local_code = local_code & chr(34) & objects(obj_num).caption & chr(92) & "0" & chr(34) & ", "
-                local_code = local_code & chr(34) & objects(obj_num).data & chr(92) & "0" & chr(34) & ", "
+                local_code = local_code & ControlChars.Quote & objects(obj_num).caption & Chr(92) & "0" & ControlChars.Quote & ", "
+                local_code = local_code & ControlChars.Quote & objects(obj_num).data & Chr(92) & "0" & ControlChars.Quote & ", "
                 local_code = local_code & objects(obj_num).type & ", "
                 local_code = local_code & objects(obj_num).window & ", "
                 local_code = local_code & objects(obj_num).callback
@@ -278,7 +272,7 @@ Partial Public Class Form1
     Private Function save_menu_data() As String
         code_TextBox.Text = ""
 
-        Dim s, L As String
+        Dim s As String
         Dim j, i, m, n As Integer
         Dim node, child As TreeNode
 
@@ -296,11 +290,11 @@ Partial Public Class Form1
             For i = 1 To n
                 s = s & node.Text & "$" 'Add header to menu_data
                 If node.Tag Is Nothing Then
-                    ' A missing tag is written as NULL, and Form1_Load turns it back into Nothing.
+                    ' A missing tag is written as NULL, and read_project turns it back into Nothing.
                     s = s & "NULL"
                 Else
                     ' A tag that contains line breaks spills onto following lines without a
-                    ' leading ^, and Form1_Load appends those lines back to the tag.
+                    ' leading ^, and read_project appends those lines back to the tag.
                     s = s + node.Tag ' Header tag
                 End If
 
@@ -314,7 +308,7 @@ Partial Public Class Form1
                         If child.Tag Is Nothing Then
                             s = s & "NULL"
                         Else
-                            s = s & CStr(child.Tag) ' Child tag
+                            s = s & child.Tag ' Child tag
                         End If
 
                         s = s & crlf & "^" 'Add End of sub menu
@@ -327,17 +321,6 @@ Partial Public Class Form1
             Next
             s = s & "%" & crlf 'Add end of menus
         End If
-
-        Dim parts() As String
-        Dim part() As String
-        parts = s.Split("^")
-        For Each p In parts
-            part = p.Split("$")
-            For Each item In part
-                L = item
-            Next
-
-        Next
 
         save_menu_data = s
 
@@ -396,7 +379,7 @@ Partial Public Class Form1
 
             L = ""
 
-            ' Field order is the file format. Form1_Load reads these fields back by position,
+            ' Field order is the file format. read_project reads these fields back by position,
             ' parts(0) to parts(27), so new fields may only be appended. Text fields must not
             ' contain ^ or the positions shift.
             L = L & Project_Name & "^"
@@ -606,8 +589,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' loading stays 1 until the whole file has been read.
-        loading = 1
+        ' loading stays True until the whole file has been read.
+        loading = True
 
         commodore_colorbox()
 
@@ -626,7 +609,7 @@ Partial Public Class Form1
 
         ' No file to load means a new, empty project.
         If load_filename = "" Then
-            loading = 0
+            loading = False
             ProjectName_TextBox.Text = Project_Name
             Exit Sub
         End If
@@ -647,7 +630,7 @@ Partial Public Class Form1
         Dim is_node As Boolean
         Dim node As TreeNode = Nothing
 
-        loading = 1
+        loading = True
 
         Dim allLines() As String = File.ReadAllLines(load_filename) ' Read file into an array
 
@@ -737,7 +720,7 @@ Partial Public Class Form1
             quitflag = True
         End If
 
-        While quitflag = 0
+        While quitflag = False
 
             ' Lines starting with ^ are menu items. Any other line continues the tag of the last
             ' item read.
@@ -797,10 +780,10 @@ Partial Public Class Form1
             menuln1 = l1.Split("^")
 
             If menuln1(0) <> "" Then
-                quitflag = 0 'continue
+                quitflag = False 'continue
 
             ElseIf menuln1(1) = "%" Then
-                quitflag = 1 'end of menus
+                quitflag = True 'end of menus
 
             End If
         End While
@@ -810,14 +793,13 @@ Partial Public Class Form1
 
         l1 = allLines(i) 'Read Next Line
 
-        quitflag = 0
-        l1 = allLines(i)
+        quitflag = False
         menuln1 = l1.Split("^")
 
         ' A leading ^% here means there are no objects. Otherwise the list is cleared so that
         ' reloading does not add duplicates.
         If menuln1(1) = "%" Then ' THus no objects
-            quitflag = 1
+            quitflag = True
         Else
             Objects_ListBox.Items.Clear() ' Reset Listbox so no dups
         End If
@@ -826,7 +808,7 @@ Partial Public Class Form1
         ' ReDim clears all objects. Indexes 1 to 120 are used, filled in file order.
         ReDim objects(120)
 
-        While quitflag = 0
+        While quitflag = False
 
             If menuln1(0) <> "" Then
 
@@ -856,10 +838,10 @@ Partial Public Class Form1
             menuln1 = l1.Split("^")
 
             If menuln1(0) <> "" Then
-                quitflag = 0 'continue
+                quitflag = False 'continue
 
             ElseIf menuln1(1) = "%" Then
-                quitflag = 1 'end of objects
+                quitflag = True 'end of objects
 
             End If
 
@@ -869,7 +851,7 @@ Partial Public Class Form1
         'Reading Objects is complete
 
         title_TextBox.Focus()
-        loading = 0
+        loading = False
 
     End Sub
     ''' <summary>
@@ -974,6 +956,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub CC65FunctionRefToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CC65FunctionRefToolStripMenuItem.Click
-        Shell("C:\Program Files\Internet Explorer\iexplore.exe http://cc65.github.io/doc/funcref.html", 1)
+        Shell("C:\Program Files\Internet Explorer\iexplore.exe http://cc65.github.io/doc/funcref.html", AppWinStyle.NormalFocus)
     End Sub
 End Class

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports WindowsApplication1.Module2.GlobalVariables
 
 
@@ -8,22 +7,22 @@ Partial Public Class Form1
     
     Private Sub CiderPressWebSiteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CiderPressWebSiteToolStripMenuItem.Click
 
-        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe www.a2ciderpress.com", 1)
+        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe www.a2ciderpress.com", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub AppleWinToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AppleWinToolStripMenuItem.Click
 
-        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe https://github.com/AppleWin/AppleWin", 1)
+        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe https://github.com/AppleWin/AppleWin", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub AltirraAtariEmulatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AltirraAtariEmulatorToolStripMenuItem.Click
 
-        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe http://www.virtualdub.org/altirra.html", 1)
+        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe http://www.virtualdub.org/altirra.html", AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub ViceCommodoreEmulatorsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViceCommodoreEmulatorsToolStripMenuItem.Click
 
-        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe http://vice-emu.sourceforge.net/index.html#vice", 1)
+        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe http://vice-emu.sourceforge.net/index.html#vice", AppWinStyle.NormalFocus)
 
     End Sub
 
@@ -265,8 +264,7 @@ Partial Public Class Form1
             MsgBox("CiderPress needs to be set up in Settings", , "CiderPress Settings")
             Exit Sub
         End If
-        ' Shell style 1 opens the program in a normal window with focus.
-        Call Shell(My.Settings.CiderPress & " " & My.Settings.CiderPressFile, 1)
+        Call Shell(My.Settings.CiderPress & " " & My.Settings.CiderPressFile, AppWinStyle.NormalFocus)
 
 
     End Sub
@@ -279,14 +277,14 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        Call Shell(My.Settings.FileZilla & " " & My.Settings.FileZillaFile, 1)
+        Call Shell(My.Settings.FileZilla & " " & My.Settings.FileZillaFile, AppWinStyle.NormalFocus)
 
 
     End Sub
 
     Private Sub TUICLibraryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TUICLibraryToolStripMenuItem.Click
 
-        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe https://sites.google.com/site/tuiclibrary/", 1)
+        Call Shell("C:\Program Files\Internet Explorer\iexplore.exe https://sites.google.com/site/tuiclibrary/", AppWinStyle.NormalFocus)
 
     End Sub
 

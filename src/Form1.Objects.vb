@@ -185,7 +185,6 @@ Partial Public Class Form1
         Object_Y_NumericUpDown.Value = objects(edit_index + 1).y
         If edit_objtype = "button" Then
             object_default_quit_CheckBox.Checked = objects(edit_index + 1).def_quit
-            object_default_quit_CheckBox.Checked = objects(edit_index + 1).def_quit
         End If
         Me.Add_Object_Button.Visible = True
         Me.Edit_Object_Button.Visible = True
@@ -347,7 +346,7 @@ Partial Public Class Form1
         Project_Name = InputBox("Input Project Name", "New Project")
     End Sub
     ''' <summary>
-    ''' Empties every objects() slot, as Form1_Load's ReDim does.
+    ''' Empties every objects() slot, as read_project's ReDim does.
     ''' </summary>
     Private Sub clear_all_objects()
         ReDim objects(120)
